@@ -1,0 +1,151 @@
+Imports System.Management
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+Imports ActivEtatsFi.My
+Imports Microsoft.Win32
+
+' The screens as the program joins them: My.Forms' default instances, opened from the main form.
+' Each test runs on a thread of its own, which owns its windows and so gets its own My.Forms.
+Public Class ScreensTests
+
+    <Fact>
+    Sub EachButtonOpensItsScreenAndAnnulerComesBack()
+        OnUiThread(
+            Sub()
+                Dim forms = MyProject.Forms
+                Dim main = forms.FormPrincipal
+                main.Show()
+                Dim screens As (Button, Func(Of Form), Func(Of Button))() = {
+                    (main.ButtonActEssai, Function() forms.FormEssai, Function() forms.FormEssai.ButtonAnnuler),
+                    (main.ButtonDemandeLicence, Function() forms.FormAlpha, Function() forms.FormAlpha.ButtonAnnuler),
+                    (main.ButtonActivation, Function() forms.FormActivation, Function() forms.FormActivation.ButtonAnnuler),
+                    (main.ButtonTransfert, Function() forms.FormTransfert, Function() forms.FormTransfert.ButtonTrAnnul)}
+                For Each screen In screens
+                    screen.Item1.PerformClick()
+                    Dim shown As Form = screen.Item2()
+                    Assert.True(shown.Visible, shown.Name)
+                    Assert.False(main.Visible)
+                    screen.Item3().PerformClick()
+                    Assert.True(main.Visible)
+                    Assert.True(shown.IsDisposed, shown.Name)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub LicenceRequestGetsTheRefusalPageNamingWhatWasSent()
+        OnUiThread(
+            Sub()
+                Dim screen = Open(Function(main) main.ButtonDemandeLicence, Function() MyProject.Forms.FormAlpha)
+                screen.TextBoxEmail.Text = "client@example.org"
+                screen.ButtonEnvoi.PerformClick()
+                Assert.True(WaitFor(Function() screen.WebBrowserExcel.DocumentTitle <> ""))
+                Dim title As String = screen.WebBrowserExcel.DocumentTitle
+                Assert.StartsWith("REFUS ", title)
+                Assert.Matches("mail=client@example.org; typepro=[^;]+; valc=" & BoardSerial() & "$", title)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub ActivationGetsVidAndValidationSaysTheLicenceIsRefused()
+        OnUiThread(
+            Sub()
+                Dim before = LicenceValues()
+                Dim screen = Open(Function(main) main.ButtonActivation, Function() MyProject.Forms.FormActivation)
+                screen.TextBoxCode.Text = "CODE-1234"
+                screen.ButtonVerification.PerformClick()
+                Assert.True(WaitFor(Function() screen.Titre = "VID mail=CODE-1234"))
+                screen.ProgressBarAct.Value = 398
+                Assert.True(WaitFor(Function() screen.ButtonValidation.Visible))
+                screen.ButtonValidation.PerformClick()
+                Assert.Equal("Echec Activation - Licence Invalide ou déjà Activée", screen.LabelInfoAct.Text)
+                Assert.Equal(before, LicenceValues())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub TrialGetsVidAndValidationSaysTheTrialIsRefused()
+        OnUiThread(
+            Sub()
+                Dim before = LicenceValues()
+                Dim screen = Open(Function(main) main.ButtonActEssai, Function() MyProject.Forms.FormEssai)
+                screen.TextBoxCode.Text = "essai@example.org"
+                screen.ButtonVerification.PerformClick()
+                Assert.True(WaitFor(Function() If(screen.Titre, "").StartsWith("VID mail=essai@example.org; typepro=")))
+                screen.ProgressBarAct.Value = 398
+                Assert.True(WaitFor(Function() screen.ButtonValidation.Visible))
+                screen.ButtonValidation.PerformClick()
+                Assert.Equal("Echec Activation - Essai déjà Activé", screen.LabelInfoAct.Text)
+                Assert.Equal(before, LicenceValues())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub TransferGetsNartAndShowsThePageAndQuitter()
+        OnUiThread(
+            Sub()
+                Dim before = LicenceValues()
+                Dim screen = Open(Function(main) main.ButtonTransfert, Function() MyProject.Forms.FormTransfert)
+                screen.TextBoxLicence.Text = "LIC-42"
+                screen.ButtonTransfert.PerformClick()
+                Assert.True(WaitFor(Function() If(screen.Titre2, "").StartsWith("NART mail=LIC-42; valc=")))
+                screen.ProgressBarTransfert.Value = 398
+                Assert.True(WaitFor(Function() screen.ButtonTransfertQuitter.Visible))
+                Assert.True(screen.WebBrowserTransfert.Visible)
+                Assert.Equal("", screen.LabelTransfert.Text)
+                Assert.Equal(before, LicenceValues())
+            End Sub)
+    End Sub
+
+    ' Clicks the main form's button and answers the screen it opened.
+    Private Shared Function Open(Of TScreen As Form)(button As Func(Of FormPrincipal, Button), screen As Func(Of TScreen)) As TScreen
+        Dim main = MyProject.Forms.FormPrincipal
+        main.Show()
+        button(main).PerformClick()
+        Return screen()
+    End Function
+
+    ' Pumps the thread's messages until the condition holds or 20 seconds have passed.
+    Private Shared Function WaitFor(condition As Func(Of Boolean)) As Boolean
+        Dim limit As Date = Date.Now.AddSeconds(20)
+        Do Until condition() OrElse Date.Now > limit
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Return condition()
+    End Function
+
+    Private Shared Function LicenceValues() As Object()
+        Return {Registry.GetValue("HKEY_CURRENT_USER\Software\PeVersion\System\PeFiles", "PeFiles", Nothing),
+                Registry.GetValue("HKEY_CURRENT_USER\Software\PeVersion\System\PeFolder", "PePlugin", Nothing),
+                Registry.GetValue("HKEY_CURRENT_USER\Software\PeEVersion\System\PeEFolder", "PeEPlugin", Nothing),
+                Registry.GetValue("HKEY_CURRENT_USER\Software\PeEVersion\System\PeEFiles", "PeEFiles", Nothing)}
+    End Function
+
+    Private Shared Function BoardSerial() As String
+        For Each board As ManagementBaseObject In New ManagementObjectSearcher("SELECT SerialNumber FROM Win32_BaseBoard").Get()
+            Return CStr(board("SerialNumber"))
+        Next
+        Return ""
+    End Function
+
+    Private Shared Sub OnUiThread(steps As Action)
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim ui As New Thread(
+            Sub()
+                Try
+                    steps()
+                Catch ex As Exception
+                    failure = ExceptionDispatchInfo.Capture(ex)
+                Finally
+                    For Each leftOver In Application.OpenForms.Cast(Of Form)().ToList()
+                        leftOver.Dispose()
+                    Next
+                End Try
+            End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.Start()
+        ui.Join()
+        failure?.Throw()
+    End Sub
+End Class
