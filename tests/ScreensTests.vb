@@ -97,6 +97,75 @@ Public Class ScreensTests
             End Sub)
     End Sub
 
+    <Fact>
+    Sub AnEmptyFieldShowsTheMessageBoxAndSendsNothing()
+        OnUiThread(
+            Sub()
+                Dim alpha = Open(Function(main) main.ButtonDemandeLicence, Function() MyProject.Forms.FormAlpha)
+                Dim activation = Open(Function(main) main.ButtonActivation, Function() MyProject.Forms.FormActivation)
+                Dim essai = Open(Function(main) main.ButtonActEssai, Function() MyProject.Forms.FormEssai)
+                Dim transfert = Open(Function(main) main.ButtonTransfert, Function() MyProject.Forms.FormTransfert)
+                For Each screen In {(alpha.ButtonEnvoi, alpha.WebBrowserExcel),
+                                    (activation.ButtonVerification, activation.WebBrowserActiv),
+                                    (essai.ButtonVerification, essai.WebBrowserActiv),
+                                    (transfert.ButtonTransfert, transfert.WebBrowserTransfert)}
+                    Assert.True(ClickClosingMessageBox(screen.Item1), screen.Item1.FindForm().Name)
+                    Assert.True(screen.Item1.Visible)
+                    Assert.Equal(WebBrowserReadyState.Uninitialized, screen.Item2.ReadyState)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub AServerThatDoesNotAnswerEndsOnImpossible()
+        Dim server As String = Environment.GetEnvironmentVariable("STUB_SERVER_URL")
+        Environment.SetEnvironmentVariable("STUB_SERVER_URL", "http://127.0.0.1:9")
+        Try
+            OnUiThread(
+                Sub()
+                    Dim activation = Open(Function(main) main.ButtonActivation, Function() MyProject.Forms.FormActivation)
+                    activation.TextBoxCode.Text = "CODE-1234"
+                    activation.ButtonVerification.PerformClick()
+                    EndsOn(activation.WebBrowserActiv, activation.ProgressBarAct, activation.LabelInfoAct, "Impossible de procéder à l'activation pour le moment !")
+                    Dim essai = Open(Function(main) main.ButtonActEssai, Function() MyProject.Forms.FormEssai)
+                    essai.TextBoxCode.Text = "essai@example.org"
+                    essai.ButtonVerification.PerformClick()
+                    EndsOn(essai.WebBrowserActiv, essai.ProgressBarAct, essai.LabelInfoAct, "Impossible de procéder à l'activation pour le moment !")
+                    Dim transfert = Open(Function(main) main.ButtonTransfert, Function() MyProject.Forms.FormTransfert)
+                    transfert.TextBoxLicence.Text = "LIC-42"
+                    transfert.ButtonTransfert.PerformClick()
+                    EndsOn(transfert.WebBrowserTransfert, transfert.ProgressBarTransfert, transfert.LabelTransfert, "Impossible de demander le transfert pour le moment !")
+                End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("STUB_SERVER_URL", server)
+        End Try
+    End Sub
+
+    ' Waits for the page load to end, brings the bar near its end and waits for the message.
+    Private Shared Sub EndsOn(browser As WebBrowser, bar As ProgressBar, label As Label, message As String)
+        Assert.True(WaitFor(Function() browser.ReadyState = WebBrowserReadyState.Complete))
+        Assert.Equal("", browser.DocumentTitle)
+        bar.Value = 398
+        Assert.True(WaitFor(Function() label.Text = message))
+    End Sub
+
+    ' Clicks, closing the message box that the click shows; answers whether one was shown.
+    Private Shared Function ClickClosingMessageBox(button As Button) As Boolean
+        Dim shown As Boolean = False
+        Using closer As New System.Windows.Forms.Timer With {.Interval = 100}
+            AddHandler closer.Tick,
+                Sub()
+                    For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Assembly Is GetType(Form).Assembly).ToList()
+                        shown = True
+                        box.Close()
+                    Next
+                End Sub
+            closer.Start()
+            button.PerformClick()
+        End Using
+        Return shown
+    End Function
+
     ' Clicks the main form's button and answers the screen it opened.
     Private Shared Function Open(Of TScreen As Form)(button As Func(Of FormPrincipal, Button), screen As Func(Of TScreen)) As TScreen
         Dim main = MyProject.Forms.FormPrincipal
