@@ -93,6 +93,14 @@ Namespace Mono.WebKit
         End Sub
 
         Private Sub Go(url As String)
+            ' Mono leaves a control whose window was made in its constructor, as this one's is, off
+            ' its form when it was hidden before the form first showed: placing it on its parent
+            ' again puts it there, where it shows once the program shows it.
+            Dim parent As Control = owner.Parent
+            Dim index As Integer = parent.Controls.GetChildIndex(owner)
+            owner.Parent = Nothing
+            owner.Parent = parent
+            parent.Controls.SetChildIndex(owner, index)
             Dim address As String = url
             Dim server As String = Environment.GetEnvironmentVariable("STUB_SERVER_URL")
             If Not String.IsNullOrEmpty(server) Then address = server.TrimEnd("/"c) & New Uri(url).PathAndQuery
@@ -118,7 +126,8 @@ Namespace Mono.WebKit
 
         Private Sub Finish(url As String, page As String)
             title = WebUtility.HtmlDecode(Regex.Match(page, "<title>(.*?)</title>", RegexOptions.IgnoreCase Or RegexOptions.Singleline).Groups(1).Value)
-            pageText.Text = WebUtility.HtmlDecode(Regex.Replace(Regex.Replace(page, "<[^>]*>", " "), "\s+", " ")).Trim()
+            Dim body As String = Regex.Replace(page, "<head>.*?</head>|<[^>]*>", " ", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            pageText.Text = WebUtility.HtmlDecode(Regex.Replace(body, "\s+", " ")).Trim()
             Raise("LoadCommited", New LoadCommitedEventArgs(url))
             Raise("LoadFinished", New LoadFinishedEventArgs(url))
             ' Mono's control makes the HtmlDocument that DocumentTitle reads only when its Document is
