@@ -1,5 +1,6 @@
 Imports System.Management
 Imports System.Runtime.ExceptionServices
+Imports System.Text.RegularExpressions
 Imports System.Threading
 Imports ActivEtatsFi.My
 Imports Microsoft.Win32
@@ -42,7 +43,7 @@ Public Class ScreensTests
                 Assert.True(WaitFor(Function() screen.WebBrowserExcel.DocumentTitle <> ""))
                 Dim title As String = screen.WebBrowserExcel.DocumentTitle
                 Assert.StartsWith("REFUS ", title)
-                Assert.Matches("mail=client@example.org; typepro=[^;]+; valc=" & BoardSerial() & "$", title)
+                Assert.Matches("mail=client@example.org; typepro=[^;]+; valc=" & Regex.Escape(BoardSerial()) & "$", title)
             End Sub)
     End Sub
 
