@@ -11,7 +11,7 @@ done
 mono stubs/bin/LicenceServer.exe "$port" &
 server=$!
 trap 'kill $server' EXIT
-until (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; do sleep 0.2; done
+until (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; do kill -0 $server; sleep 0.2; done
 export MONO_PATH=$PWD/stubs/bin MONO_BROWSER_ENGINE=webkit STUB_SERVER_URL=http://127.0.0.1:$port
 [ $# -gt 0 ] || set -- mono src/bin/Debug/net48/ActivEtatsFi.exe
 "$@"
