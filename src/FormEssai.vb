@@ -67,7 +67,7 @@ Public Class FormEssai
 
                 Dim arghwash As String = GetMotherboardSerialNumber()
                 Dim machaine As String = "Paie Excel ESSAI"
-                Dim monstringActivation As String = "?mail=" & TextBoxCode.Text & "&typepro=" & machaine & "&valc=" & arghwash
+                Dim monstringActivation As String = "?mail=" & Uri.EscapeDataString(TextBoxCode.Text) & "&typepro=" & machaine & "&valc=" & arghwash
                 Dim MaUrl As New Uri("https://activation.example/paie_excel/activation_essai_paieexcel.php" & monstringActivation)
 
                 WebBrowserActiv.Url = MaUrl

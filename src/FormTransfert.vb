@@ -62,7 +62,6 @@ Public Class FormTransfert
     End Sub
 
     Public Sub ButtonTransfert_Click(sender As Object, e As EventArgs) Handles ButtonTransfert.Click
-        ButtonTrAnnul.Hide()
 
         If TextBoxLicence.Text = "" Or My.Computer.Network.IsAvailable = False Then
 
@@ -73,6 +72,7 @@ Public Class FormTransfert
 
                 ProgressBarTransfert.Show()
                 ButtonTransfert.Hide()
+                ButtonTrAnnul.Hide()
                 TimerTransfert.Start()
                 Dim Chaine = GetMotherboardSerialNumber()
 
@@ -80,7 +80,7 @@ Public Class FormTransfert
                 Dim CompteR As String
 
                 CompteR = TextBoxLicence.Text
-                Param = "?mail=" & CompteR & "&valc=" & Chaine
+                Param = "?mail=" & Uri.EscapeDataString(CompteR) & "&valc=" & Chaine
                 Dim url As New Uri("https://allazo.com/paie_excel/transfert_licence_paieexcel.php" & Param)
                 WebBrowserTransfert.Url = url
 

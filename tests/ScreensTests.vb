@@ -70,9 +70,9 @@ Public Class ScreensTests
             Sub()
                 Dim before = LicenceValues()
                 Dim screen = Open(Function(main) main.ButtonActEssai, Function() MyProject.Forms.FormEssai)
-                screen.TextBoxCode.Text = "essai@example.org"
+                screen.TextBoxCode.Text = "essai+test@example.org"
                 screen.ButtonVerification.PerformClick()
-                Assert.True(WaitFor(Function() If(screen.Titre, "").StartsWith("VID mail=essai@example.org; typepro=")))
+                Assert.True(WaitFor(Function() If(screen.Titre, "").StartsWith("VID mail=essai+test@example.org; typepro=")))
                 screen.ProgressBarAct.Value = 398
                 Assert.True(WaitFor(Function() screen.ButtonValidation.Visible))
                 screen.ButtonValidation.PerformClick()
@@ -87,9 +87,9 @@ Public Class ScreensTests
             Sub()
                 Dim before = LicenceValues()
                 Dim screen = Open(Function(main) main.ButtonTransfert, Function() MyProject.Forms.FormTransfert)
-                screen.TextBoxLicence.Text = "LIC-42"
+                screen.TextBoxLicence.Text = "LIC+42"
                 screen.ButtonTransfert.PerformClick()
-                Assert.True(WaitFor(Function() If(screen.Titre2, "").StartsWith("NART mail=LIC-42; valc=")))
+                Assert.True(WaitFor(Function() If(screen.Titre2, "").StartsWith("NART mail=LIC+42; valc=")))
                 screen.ProgressBarTransfert.Value = 398
                 Assert.True(WaitFor(Function() screen.ButtonTransfertQuitter.Visible))
                 Assert.True(screen.WebBrowserTransfert.Visible)
@@ -106,12 +106,13 @@ Public Class ScreensTests
                 Dim activation = Open(Function(main) main.ButtonActivation, Function() MyProject.Forms.FormActivation)
                 Dim essai = Open(Function(main) main.ButtonActEssai, Function() MyProject.Forms.FormEssai)
                 Dim transfert = Open(Function(main) main.ButtonTransfert, Function() MyProject.Forms.FormTransfert)
-                For Each screen In {(alpha.ButtonEnvoi, alpha.WebBrowserExcel),
-                                    (activation.ButtonVerification, activation.WebBrowserActiv),
-                                    (essai.ButtonVerification, essai.WebBrowserActiv),
-                                    (transfert.ButtonTransfert, transfert.WebBrowserTransfert)}
+                For Each screen In {(alpha.ButtonEnvoi, alpha.WebBrowserExcel, alpha.ButtonAnnuler),
+                                    (activation.ButtonVerification, activation.WebBrowserActiv, activation.ButtonAnnuler),
+                                    (essai.ButtonVerification, essai.WebBrowserActiv, essai.ButtonAnnuler),
+                                    (transfert.ButtonTransfert, transfert.WebBrowserTransfert, transfert.ButtonTrAnnul)}
                     Assert.True(ClickClosingMessageBox(screen.Item1), screen.Item1.FindForm().Name)
                     Assert.True(screen.Item1.Visible)
+                    Assert.True(screen.Item3.Visible, screen.Item1.FindForm().Name)
                     Assert.Equal(WebBrowserReadyState.Uninitialized, screen.Item2.ReadyState)
                 Next
             End Sub)
