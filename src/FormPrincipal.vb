@@ -8,7 +8,7 @@ Public Class FormPrincipal
     End Sub
 
     Private Sub ButtonDemandeLicence_Click(sender As Object, e As EventArgs) Handles ButtonDemandeLicence.Click
-        My.Forms.FormAlpha.Show()
+        My.Forms.FormDemandeLicence.Show()
         ' Hide keeps this form alive instead of closing it.
         Hide()
     End Sub

@@ -18,7 +18,7 @@ Public Class ScreensTests
                 main.Show()
                 Dim screens As (Button, Func(Of Form), Func(Of Button))() = {
                     (main.ButtonActEssai, Function() forms.FormEssai, Function() forms.FormEssai.ButtonAnnuler),
-                    (main.ButtonDemandeLicence, Function() forms.FormAlpha, Function() forms.FormAlpha.ButtonAnnuler),
+                    (main.ButtonDemandeLicence, Function() forms.FormDemandeLicence, Function() forms.FormDemandeLicence.ButtonAnnuler),
                     (main.ButtonActivation, Function() forms.FormActivation, Function() forms.FormActivation.ButtonAnnuler),
                     (main.ButtonTransfert, Function() forms.FormTransfert, Function() forms.FormTransfert.ButtonTrAnnul)}
                 For Each screen In screens
@@ -37,7 +37,7 @@ Public Class ScreensTests
     Sub LicenceRequestGetsTheRefusalPageNamingWhatWasSent()
         OnUiThread(
             Sub()
-                Dim screen = Open(Function(main) main.ButtonDemandeLicence, Function() MyProject.Forms.FormAlpha)
+                Dim screen = Open(Function(main) main.ButtonDemandeLicence, Function() MyProject.Forms.FormDemandeLicence)
                 screen.TextBoxEmail.Text = "client@example.org"
                 screen.ButtonEnvoi.PerformClick()
                 Assert.True(WaitFor(Function() screen.WebBrowserExcel.DocumentTitle <> ""))
@@ -102,11 +102,11 @@ Public Class ScreensTests
     Sub AnEmptyFieldShowsTheMessageBoxAndSendsNothing()
         OnUiThread(
             Sub()
-                Dim alpha = Open(Function(main) main.ButtonDemandeLicence, Function() MyProject.Forms.FormAlpha)
+                Dim demandeLicence = Open(Function(main) main.ButtonDemandeLicence, Function() MyProject.Forms.FormDemandeLicence)
                 Dim activation = Open(Function(main) main.ButtonActivation, Function() MyProject.Forms.FormActivation)
                 Dim essai = Open(Function(main) main.ButtonActEssai, Function() MyProject.Forms.FormEssai)
                 Dim transfert = Open(Function(main) main.ButtonTransfert, Function() MyProject.Forms.FormTransfert)
-                For Each screen In {(alpha.ButtonEnvoi, alpha.WebBrowserExcel, alpha.ButtonAnnuler),
+                For Each screen In {(demandeLicence.ButtonEnvoi, demandeLicence.WebBrowserExcel, demandeLicence.ButtonAnnuler),
                                     (activation.ButtonVerification, activation.WebBrowserActiv, activation.ButtonAnnuler),
                                     (essai.ButtonVerification, essai.WebBrowserActiv, essai.ButtonAnnuler),
                                     (transfert.ButtonTransfert, transfert.WebBrowserTransfert, transfert.ButtonTrAnnul)}

@@ -1,6 +1,6 @@
 Imports System.Management
 
-Public Class FormAlpha
+Public Class FormDemandeLicence
 
     Private Sub ButtonEnvoi_Click(sender As Object, e As EventArgs) Handles ButtonEnvoi.Click
         If TextBoxEmail.Text = "" Or My.Computer.Network.IsAvailable = False Then
@@ -35,7 +35,7 @@ Public Class FormAlpha
         End If
     End Sub
 
-    Private Sub FormAlpha_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FormDemandeLicence_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ButtonQuitter.Hide()
         LabelInfos.Hide()
 

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class FormAlpha
+Partial Class FormDemandeLicence
     Inherits System.Windows.Forms.Form
 
     'Form remplace la méthode Dispose pour nettoyer la liste des composants.
@@ -22,7 +22,7 @@ Partial Class FormAlpha
     'Ne la modifiez pas à l'aide de l'éditeur de code.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormAlpha))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FormDemandeLicence))
         Me.LabelEmail = New System.Windows.Forms.Label()
         Me.TextBoxEmail = New System.Windows.Forms.TextBox()
         Me.ButtonEnvoi = New System.Windows.Forms.Button()
@@ -125,7 +125,7 @@ Partial Class FormAlpha
         Me.ButtonAnnuler.Text = "Annuler"
         Me.ButtonAnnuler.UseVisualStyleBackColor = False
         '
-        'FormAlpha
+        'FormDemandeLicence
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -145,7 +145,7 @@ Partial Class FormAlpha
         Me.Margin = New System.Windows.Forms.Padding(4)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "FormAlpha"
+        Me.Name = "FormDemandeLicence"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Demande de licence - Editions Verdane - Paie Excel - V6"
         Me.ResumeLayout(False)
