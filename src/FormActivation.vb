@@ -51,8 +51,8 @@ Public Class FormActivation
             ButtonAnnuler.Hide()
             ProgressBarAct.Show()
             TimerAct.Start()
-            Dim Vid As String = "?mail=" & Uri.EscapeDataString(TextBoxCode.Text)
-            Dim url As New Uri("https://allazo.example/paie_excel/activation_licence_paieexcel.php" & Vid)
+            Dim Param As String = "?mail=" & Uri.EscapeDataString(TextBoxCode.Text)
+            Dim url As New Uri("https://allazo.example/paie_excel/activation_licence_paieexcel.php" & Param)
             WebBrowserActiv.Url = url
 
         Catch ex As Exception

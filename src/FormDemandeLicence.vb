@@ -24,9 +24,9 @@ Public Class FormDemandeLicence
 
                 ' Escaping the email keeps an & or + in it from splitting or altering the query
                 ' string.
-                Dim URL2 As String = "?mail=" + Uri.EscapeDataString(TextBoxEmail.Text) + "&typepro=" + typepro + "&valc=" + valC
-                Dim url3 As New Uri("https://editions-verdane.example/paie_excel/demande_licence_paieexcel.php" + URL2)
-                WebBrowserExcel.Url = url3
+                Dim Param As String = "?mail=" + Uri.EscapeDataString(TextBoxEmail.Text) + "&typepro=" + typepro + "&valc=" + valC
+                Dim url As New Uri("https://editions-verdane.example/paie_excel/demande_licence_paieexcel.php" + Param)
+                WebBrowserExcel.Url = url
 
             Catch ex As Exception
                 MsgBox(ex.Message)

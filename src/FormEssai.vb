@@ -65,12 +65,12 @@ Public Class FormEssai
                 TimerAct.Start()
 
 
-                Dim arghwash As String = GetMotherboardSerialNumber()
-                Dim machaine As String = "Paie Excel ESSAI"
-                Dim monstringActivation As String = "?mail=" & Uri.EscapeDataString(TextBoxCode.Text) & "&typepro=" & machaine & "&valc=" & arghwash
-                Dim MaUrl As New Uri("https://activation.example/paie_excel/activation_essai_paieexcel.php" & monstringActivation)
+                Dim valC As String = GetMotherboardSerialNumber()
+                Dim typepro As String = "Paie Excel ESSAI"
+                Dim Param As String = "?mail=" & Uri.EscapeDataString(TextBoxCode.Text) & "&typepro=" & typepro & "&valc=" & valC
+                Dim url As New Uri("https://activation.example/paie_excel/activation_essai_paieexcel.php" & Param)
 
-                WebBrowserActiv.Url = MaUrl
+                WebBrowserActiv.Url = url
 
 
             Catch ex As Exception

@@ -74,13 +74,13 @@ Public Class FormTransfert
                 ButtonTransfert.Hide()
                 ButtonTrAnnul.Hide()
                 TimerTransfert.Start()
-                Dim Chaine = GetMotherboardSerialNumber()
+                Dim valC = GetMotherboardSerialNumber()
 
                 Dim Param As String
                 Dim CompteR As String
 
                 CompteR = TextBoxLicence.Text
-                Param = "?mail=" & Uri.EscapeDataString(CompteR) & "&valc=" & Chaine
+                Param = "?mail=" & Uri.EscapeDataString(CompteR) & "&valc=" & valC
                 Dim url As New Uri("https://allazo.com/paie_excel/transfert_licence_paieexcel.php" & Param)
                 WebBrowserTransfert.Url = url
 
@@ -100,18 +100,18 @@ Public Class FormTransfert
     End Sub
 
     Private Function GetMotherboardSerialNumber() As String
-        Dim objQuery As New ManagementObjectSearcher("SELECT SerialNumber FROM Win32_BaseBoard")
-        Dim srlz_o As String = ""
+        Dim searcher As New ManagementObjectSearcher("SELECT SerialNumber FROM Win32_BaseBoard")
+        Dim serialNumber As String = ""
 
         Try
-            For Each obj As ManagementObject In objQuery.Get()
-                srlz_o = obj("SerialNumber").ToString
+            For Each obj As ManagementObject In searcher.Get()
+                serialNumber = obj("SerialNumber").ToString
             Next
         Catch ex As Exception
             MessageBox.Show("Erreur inconnue")
         End Try
 
-        Return srlz_o
+        Return serialNumber
     End Function
 
 
