@@ -77,10 +77,8 @@ Public Class FormTransfert
                 Dim valC = GetMotherboardSerialNumber()
 
                 Dim Param As String
-                Dim CompteR As String
 
-                CompteR = TextBoxLicence.Text
-                Param = "?mail=" & Uri.EscapeDataString(CompteR) & "&valc=" & valC
+                Param = "?mail=" & Uri.EscapeDataString(TextBoxLicence.Text) & "&valc=" & valC
                 Dim url As New Uri("https://allazo.com/paie_excel/transfert_licence_paieexcel.php" & Param)
                 WebBrowserTransfert.Url = url
 
