@@ -5,7 +5,7 @@ Public Class FormDemandeLicence
     Private Sub ButtonEnvoi_Click(sender As Object, e As EventArgs) Handles ButtonEnvoi.Click
         If TextBoxEmail.Text = "" Or My.Computer.Network.IsAvailable = False Then
 
-            MsgBox("Veuillez remplir le champ email" + Chr(13) + "Ou connexion internet absente" + Chr(13) + "if network in't available, please try later")
+            MsgBox("Veuillez remplir le champ email" + vbCr + "Ou connexion internet absente" + vbCr + "if network in't available, please try later")
             Exit Sub
 
         Else
